@@ -20,7 +20,7 @@ Public Class Add_Meeting
          System.AppDomain.CurrentDomain.BaseDirectory & "staticfiles")
         Dim fi As IO.FileInfo
         For Each fi In DirectoryName.GetFiles
-            acat.Items.Add(fi)
+            acat.Items.Add(fi.Name)
             acat.Text = "Friends"
         Next fi
     End Sub

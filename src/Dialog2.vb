@@ -43,7 +43,7 @@ Public Class Dialog2
         Dim ACat_Dosyalar As IO.FileInfo() = ACat_Info.GetFiles
         Dim ACat_sira As IO.FileInfo
         For Each ACat_sira In ACat_Dosyalar
-            acat.Items.Add(ACat_sira)
+            acat.Items.Add(ACat_sira.Name)
             acat.Text = "Friends"
 
         Next

@@ -80,7 +80,7 @@ Partial Public Class Form1
         Dim Files() As String = System.IO.Directory.GetFiles(File)
 
         For Each fName In Files
-            rName = fName.Substring(fName.LastIndexOf("\") + 1)
+            rName = Path.GetFileName(fName)
 
             Dim listViewItem As New ListViewItem
             listViewItem.Text = rName
@@ -95,7 +95,7 @@ Partial Public Class Form1
         Dim Files() As String = System.IO.Directory.GetFiles(File)
 
         For Each fName In Files
-            rName = fName.Substring(fName.LastIndexOf("\") + 1)
+            rName = Path.GetFileName(fName)
 
             Dim listViewItem As New ListViewItem
             listViewItem.Text = rName
@@ -108,8 +108,8 @@ Partial Public Class Form1
         Dim dirInfo As New DirectoryInfo(System.AppDomain.CurrentDomain.BaseDirectory & "staticfiles")
         Dim fileInfo() As FileInfo = dirInfo.GetFiles()
         For Each Flie As FileInfo In fileInfo
-            acat.Items.Add(Flie)
-            cat.Items.Add(Flie)
+            acat.Items.Add(Flie.Name)
+            cat.Items.Add(Flie.Name)
             acat.Text = "Friends"
 
         Next

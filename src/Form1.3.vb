@@ -212,7 +212,7 @@ Partial Public Class Form1
         Else
             ' TempCat holds the category now shown. The same category appends to it; a different
             ' one moves the selected row there.
-            If TempCat.text = acat.Text Then
+            If TempCat = acat.Text Then
                 UzerineYaz()
             Else
                 DigerKategoriyeEkle()
@@ -498,11 +498,11 @@ Partial Public Class Form1
     End Sub
 
     Private Sub SettingsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        Dialog3.Show()
+        iSettings.Show()
         Me.Enabled = False
     End Sub
 
-    Private Sub UpdateToolStripMenuItem_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Friend Sub UpdateToolStripMenuItem_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs)
         If File.Exists(AppDomain.CurrentDomain.BaseDirectory & "\Updater.exe") Then
             ' End stops the process at once after the updater starts, without raising FormClosing
             ' or other close events.
