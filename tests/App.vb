@@ -1,0 +1,97 @@
+Imports System.Reflection
+Imports System.Runtime.Serialization.Formatters.Binary
+Imports Forms = iContacts.My.MyProject
+
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' Starts and restarts the program as its users do, with its default form instances, and
+''' answers its message boxes.
+''' </summary>
+Module App
+    Public ReadOnly Home As String = FixBase()
+    Public ReadOnly Today As String = Date.Now.ToString("MMMMM\-dd\-yyyy\, dddd")
+
+    ' xunit gives the test domain a base folder without the closing separator that the
+    ' program's paths (BaseDirectory & "archive") expect, as Windows and Mono give a program.
+    Private Function FixBase() As String
+        Dim p = GetType(AppDomain).GetProperty("SetupInformationNoCopy", BindingFlags.NonPublic Or BindingFlags.Instance)
+        Dim s As AppDomainSetup = p.GetValue(AppDomain.CurrentDomain)
+        If Not s.ApplicationBase.EndsWith("/") Then s.ApplicationBase &= "/"
+        Return AppDomain.CurrentDomain.BaseDirectory
+    End Function
+
+    ''' <summary>A first start: no data, no stored settings.</summary>
+    Function Fresh() As iContacts.Form1
+        CloseAll()
+        For Each d In {"archive", "staticfiles", "backup"}
+            If Directory.Exists(Home & d) Then Directory.Delete(Home & d, True)
+        Next
+        File.Delete(Home & "LData.dat")
+        Try
+            DeleteSetting("iContacts")
+        Catch
+        End Try
+        Return Start()
+    End Function
+
+    ''' <summary>Closes the program and starts it again on the same files and settings.</summary>
+    Function Restart() As iContacts.Form1
+        CloseAll()
+        Return Start()
+    End Function
+
+    Private Function Start() As iContacts.Form1
+        Forms.Forms.Form1.Show()
+        Application.DoEvents()
+        Return Forms.Forms.Form1
+    End Function
+
+    Sub CloseAll()
+        With Forms.Forms
+            .MetInformer = Nothing
+            .UpdateInf = Nothing
+            .UpdaterForm = Nothing
+            .Add_Meeting = Nothing
+            .Dialog2 = Nothing
+            .Form2 = Nothing
+            .iSettings = Nothing
+            .Form1 = Nothing
+        End With
+    End Sub
+
+    ''' <summary>Runs the action, answers each message box it shows, and returns their texts.</summary>
+    Function Answer(ByVal button As DialogResult, ByVal action As Action) As String
+        Dim texts As String = ""
+        Dim t As New Timer With {.Interval = 50}
+        AddHandler t.Tick, Sub()
+                               For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+                                   If f.GetType.Name = "MessageBoxForm" Then
+                                       texts &= f.GetType.GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f) & vbLf
+                                       f.DialogResult = button
+                                   End If
+                               Next
+                           End Sub
+        t.Start()
+        Try
+            action()
+        Finally
+            t.Dispose()
+        End Try
+        Return texts
+    End Function
+
+    ''' <summary>Raises an event of a control as a user's input would, through its On... method.</summary>
+    Sub Raise(ByVal target As Object, ByVal name As String, ByVal e As EventArgs)
+        target.GetType.GetMethod("On" & name, BindingFlags.NonPublic Or BindingFlags.Instance, Nothing, {e.GetType}, Nothing).Invoke(target, {e})
+        Application.DoEvents()
+    End Sub
+
+    ''' <summary>The rows a data file holds, each as its cells' texts joined by "|".</summary>
+    Function Rows(ByVal file As String) As List(Of String)
+        Using fs As New FileStream(Home & file, FileMode.Open)
+            Return CType(New BinaryFormatter().Deserialize(fs), ArrayList).Cast(Of ListViewItem) _
+                .Select(Function(i) String.Join("|", i.SubItems.Cast(Of ListViewItem.ListViewSubItem).Select(Function(s) s.Text))).ToList()
+        End Using
+    End Function
+End Module
