@@ -681,6 +681,7 @@ Partial Public Class Form1
             If tmp <> lastSearch Then
                 lastSearch = tmp
                 currentIndex = 0
+                matchingList.Clear()
 
                 FindInList(lVeri, uSearch.Text)
 
@@ -689,7 +690,7 @@ Partial Public Class Form1
             HighLightInList(lVeri)
 
             ' Every search adds a history entry, repeated terms included.
-            uSearch.Items.Add(uSearch.Text)
+            uSearch.Items.Add(tmp)
 
         End If
         ' Searching always opens the side panel and keeps the aup check in step with it.
@@ -708,6 +709,7 @@ Partial Public Class Form1
             If tmp <> lastSearch Then
                 lastSearch = tmp
                 currentIndex = 0
+                matchingList.Clear()
 
                 FindInList(lMeet, uSearch.Text)
 
@@ -715,13 +717,13 @@ Partial Public Class Form1
 
             HighLightInList(lMeet)
 
-            uSearch.Items.Add(uSearch.Text)
+            uSearch.Items.Add(tmp)
 
 
         End If
     End Sub
 
-    Private Sub uSearch_Click_1(ByVal sender As Object, ByVal e As System.EventArgs) Handles uSearch.Click
+    Private Sub uSearch_Click_1(ByVal sender As Object, ByVal e As System.EventArgs) Handles uSearch.Click, uSearch.Enter
         ' Clears the placeholder on first click so the user types into an empty box.
         If uSearch.Text = "Search..." Then
             uSearch.Text = ""
