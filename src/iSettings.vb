@@ -8,6 +8,7 @@ Public Class iSettings
         ' backup settings from this instance. Unsaved changes are dropped by reading them again.
         If e.CloseReason = CloseReason.UserClosing Then
             e.Cancel = True
+            CheckBox1.Checked = False
             Form1.Ayarlar()
             Form1.Enabled = True
             Me.Hide()

@@ -1,0 +1,80 @@
+Imports Forms = iContacts.My.MyProject
+
+Public Class SettingsTests
+    Private Shared Function Settings(ByVal f As iContacts.Form1, ByVal backup As Boolean) As iContacts.iSettings
+        f.HelpToolStripMenuItem1.PerformClick()
+        Dim s = Forms.Forms.iSettings
+        s.CheckBox1.Checked = backup
+        s.ABT1.Text = Home & "backup/users"
+        s.ABT2.Text = Home & "backup/meetings"
+        s.StoragePath.Text = Home
+        s.Button1.PerformClick()
+        Return s
+    End Function
+
+    Private Shared Sub AddUserAndMeeting(ByVal f As iContacts.Form1)
+        f.auser.Text = "Ann"
+        f.Button2.PerformClick()
+        f.MeetingToolStripMenuItem.PerformClick()
+        Dim a = Forms.Forms.Add_Meeting
+        a.TextBox1.Text = "Ann"
+        a.Button1.PerformClick()
+    End Sub
+
+    <Fact>
+    Public Sub SavedSettingsLast()
+        Dim f = Fresh()
+        Assert.StartsWith("AutoBackup is disabled.", f.ToolStripStatusLabel1.Text)
+        f.HelpToolStripMenuItem1.PerformClick()
+        Assert.False(f.Enabled)
+        Dim s = Settings(f, True)
+        Assert.False(s.Visible)
+        Assert.True(f.Enabled)
+        Assert.StartsWith("AutoBackup is enabled!", f.ToolStripStatusLabel1.Text)
+        Assert.True(Directory.Exists(Home & "backup/users") And Directory.Exists(Home & "backup/meetings"))
+        f = Restart()
+        Assert.StartsWith("AutoBackup is enabled!", f.ToolStripStatusLabel1.Text)
+        f.AutoBackupToolStripMenuItem.PerformClick()
+        s = Forms.Forms.iSettings
+        Assert.True(s.Visible)
+        Assert.Same(s.CheckBox1, s.ActiveControl)
+        Assert.True(s.CheckBox1.Checked)
+        Assert.Equal(Home & "backup/users", s.ABT1.Text)
+        Assert.Equal(Home & "backup/meetings", s.ABT2.Text)
+        Assert.Equal(Home, s.StoragePath.Text)
+    End Sub
+
+    <Fact>
+    Public Sub CancelDropsTheChanges()
+        Dim f = Fresh()
+        f.HelpToolStripMenuItem1.PerformClick()
+        Dim s = Forms.Forms.iSettings
+        s.CheckBox1.Checked = True
+        s.ABT1.Text = "/elsewhere"
+        s.Button2.PerformClick()
+        Assert.True(f.Enabled)
+        Assert.False(s.CheckBox1.Checked)
+        Assert.Equal("", s.ABT1.Text)
+        Assert.StartsWith("AutoBackup is disabled.", f.ToolStripStatusLabel1.Text)
+    End Sub
+
+    <Fact>
+    Public Sub BackupOnCopiesUsersAndMeetings()
+        Dim f = Fresh()
+        Settings(f, True)
+        AddUserAndMeeting(f)
+        Assert.Equal({"Ann||||Friends"}, Rows("backup/users/Friends"))
+        Assert.Equal(Rows("archive/" & Today), Rows("backup/meetings/" & Today))
+        Assert.Single(Rows("archive/" & Today))
+    End Sub
+
+    <Fact>
+    Public Sub BackupOffCopiesNothing()
+        Dim f = Fresh()
+        Settings(f, False)
+        Directory.CreateDirectory(Home & "backup/meetings")
+        AddUserAndMeeting(f)
+        Assert.False(Directory.Exists(Home & "backup/users"))
+        Assert.Empty(Directory.GetFiles(Home & "backup/meetings"))
+    End Sub
+End Class
