@@ -123,6 +123,7 @@ Module ParsingUsingXmlTextReader
         If Left(theURL, 7).ToUpper = "HTTP://" Then
             Try
                 Stream = webClient.OpenRead(theURL)
+                Stream.Close()
                 UpdaterForm.Label1.Text = "Server is running."
             Catch ex As Exception
                 MsgBox("Update server is down, please re-try later.", MsgBoxStyle.Exclamation, "Information")

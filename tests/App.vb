@@ -49,6 +49,9 @@ Module App
 
     Sub CloseAll()
         With Forms.Forms
+            .Dialog1 = Nothing
+            .UpdateHistory = Nothing
+            .DBInfo = Nothing
             .MetInformer = Nothing
             .UpdateInf = Nothing
             .UpdaterForm = Nothing
@@ -58,6 +61,34 @@ Module App
             .iSettings = Nothing
             .Form1 = Nothing
         End With
+    End Sub
+
+    ''' <summary>Adds a contact through the Add tab.</summary>
+    Sub AddUser(ByVal f As iContacts.Form1, ByVal name As String, ByVal category As String, Optional ByVal mail As String = "")
+        f.auser.Text = name
+        f.aphone.Text = "555-" & name.Length
+        f.aemail.Text = mail
+        f.aadress.Text = "Planet Earth"
+        f.acat.Text = category
+        f.Button2.PerformClick()
+    End Sub
+
+    ''' <summary>New > Meeting with the first contact of Friends double-clicked, on the given day.</summary>
+    Function AddMeeting(ByVal f As iContacts.Form1, ByVal day As Date) As iContacts.Add_Meeting
+        f.MeetingToolStripMenuItem.PerformClick()
+        Dim a = Forms.Forms.Add_Meeting
+        a.acat.Text = "Friends"
+        SelectRow(a.lVeri, 0)
+        Raise(a.lVeri, "DoubleClick", EventArgs.Empty)
+        a.DateTimePicker1.Value = day
+        a.Button1.PerformClick()
+        Return a
+    End Function
+
+    Sub SelectRow(ByVal list As ListView, ByVal index As Integer)
+        list.SelectedItems.Clear()
+        list.Items(index).Selected = True
+        Application.DoEvents()
     End Sub
 
     ''' <summary>Runs the action, answers each message box it shows, and returns their texts.</summary>

@@ -1,19 +1,4 @@
 Public Class ContactTests
-    Private Shared Sub AddUser(ByVal f As iContacts.Form1, ByVal name As String, ByVal category As String, Optional ByVal mail As String = "")
-        f.auser.Text = name
-        f.aphone.Text = "555-" & name.Length
-        f.aemail.Text = mail
-        f.aadress.Text = "Planet Earth"
-        f.acat.Text = category
-        f.Button2.PerformClick()
-    End Sub
-
-    Private Shared Sub SelectRow(ByVal list As ListView, ByVal index As Integer)
-        list.SelectedItems.Clear()
-        list.Items(index).Selected = True
-        Application.DoEvents()
-    End Sub
-
     <Fact>
     Public Sub AddIntoTheShownCategory()
         Dim f = Fresh()

@@ -7,28 +7,9 @@ Public Class MeetingTests
         Return list.Items.Cast(Of ListViewItem).Select(Function(i) String.Join("|", i.SubItems.Cast(Of ListViewItem.ListViewSubItem).Select(Function(s) s.Text)))
     End Function
 
-    Private Shared Sub SelectRow(ByVal list As ListView, ByVal index As Integer)
-        list.SelectedItems.Clear()
-        list.Items(index).Selected = True
-        Application.DoEvents()
-    End Sub
-
-    ''' <summary>New > Meeting, the first contact of Friends double-clicked, on the given day.</summary>
-    Private Shared Function AddMeeting(ByVal f As iContacts.Form1, ByVal day As Date) As iContacts.Add_Meeting
-        f.MeetingToolStripMenuItem.PerformClick()
-        Dim a = Forms.Forms.Add_Meeting
-        a.acat.Text = "Friends"
-        SelectRow(a.lVeri, 0)
-        Raise(a.lVeri, "DoubleClick", EventArgs.Empty)
-        a.DateTimePicker1.Value = day
-        a.Button1.PerformClick()
-        Return a
-    End Function
-
     Private Shared Function WithContact() As iContacts.Form1
         Dim f = Fresh()
-        f.auser.Text = "Ann"
-        f.Button2.PerformClick()
+        AddUser(f, "Ann", "Friends")
         Return f
     End Function
 
