@@ -31,17 +31,14 @@ Public Class CategoryTests
         Assert.Contains("Club", Names(f.uCate))
         Assert.Contains("Club", f.acat.Items.Cast(Of String))
         Assert.Contains("Club", f.cat.Items.Cast(Of String))
-        f.auser.Text = "Zed"
-        f.acat.Text = "Club"
-        f.Button2.PerformClick()
-        Assert.Equal({"Zed||||Club"}, Rows("staticfiles/Club"))
+        AddUser(f, "Zed", "Club")
+        Assert.Equal({"Zed|555-3||Planet Earth|Club"}, Rows("staticfiles/Club"))
     End Sub
 
     <Fact>
     Public Sub NewCategoryRefusesAnEmptyOrTakenName()
         Dim f = Fresh()
-        f.auser.Text = "Ann"
-        f.Button2.PerformClick()
+        AddUser(f, "Ann", "Friends")
         Dim d As iContacts.Form2 = Nothing
         Assert.Equal("Category name is empty!" & vbLf, Answer(DialogResult.OK, Sub() d = NewCategory(f, "")))
         Assert.Equal("The category Friends already exists." & vbLf, Answer(DialogResult.OK, Sub() d = NewCategory(f, "Friends")))

@@ -12,15 +12,6 @@ Public Class SettingsTests
         Return s
     End Function
 
-    Private Shared Sub AddUserAndMeeting(ByVal f As iContacts.Form1)
-        f.auser.Text = "Ann"
-        f.Button2.PerformClick()
-        f.MeetingToolStripMenuItem.PerformClick()
-        Dim a = Forms.Forms.Add_Meeting
-        a.TextBox1.Text = "Ann"
-        a.Button1.PerformClick()
-    End Sub
-
     <Fact>
     Public Sub SavedSettingsLast()
         Dim f = Fresh()
@@ -62,8 +53,10 @@ Public Class SettingsTests
     Public Sub BackupOnCopiesUsersAndMeetings()
         Dim f = Fresh()
         Settings(f, True)
-        AddUserAndMeeting(f)
-        Assert.Equal({"Ann||||Friends"}, Rows("backup/users/Friends"))
+        AddUser(f, "Ann", "Friends")
+        AddMeeting(f, Date.Now)
+        Assert.Single(Rows("backup/users/Friends"))
+        Assert.Equal(Rows("staticfiles/Friends"), Rows("backup/users/Friends"))
         Assert.Equal(Rows("archive/" & Today), Rows("backup/meetings/" & Today))
         Assert.Single(Rows("archive/" & Today))
     End Sub
@@ -73,7 +66,8 @@ Public Class SettingsTests
         Dim f = Fresh()
         Settings(f, False)
         Directory.CreateDirectory(Home & "backup/meetings")
-        AddUserAndMeeting(f)
+        AddUser(f, "Ann", "Friends")
+        AddMeeting(f, Date.Now)
         Assert.False(Directory.Exists(Home & "backup/users"))
         Assert.Empty(Directory.GetFiles(Home & "backup/meetings"))
     End Sub
