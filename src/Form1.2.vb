@@ -372,9 +372,9 @@ Partial Public Class Form1
             lVeri.SelectedItems(0).Remove()
         End If
 
-        ' The whole list overwrites the file named after the category in acat. BaseDirectory
-        ' already ends with a separator, and Windows accepts the forward slash here.
-        Dim file As New System.IO.FileStream(System.AppDomain.CurrentDomain.BaseDirectory & "staticfiles/" & acat.Text, IO.FileMode.Create)
+        ' The whole list overwrites the file of TempCat, the category last loaded into the list.
+        ' BaseDirectory already ends with a separator, and Windows accepts the forward slash here.
+        Dim file As New System.IO.FileStream(System.AppDomain.CurrentDomain.BaseDirectory & "staticfiles/" & TempCat, IO.FileMode.Create)
         BinFormatter.Serialize(file, New ArrayList(lVeri.Items))
         file.Close()
         ' Settings are re-read so the backup below follows the latest stored options.

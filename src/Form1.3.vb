@@ -183,6 +183,7 @@ Partial Public Class Form1
 
                 Me.Text = ctmp & " - " & "iContacts"
                 bUser.Text = "Users" & " (" & lVeri.Items.Count & ")"
+                TempCat = ctmp
 
 
                 'backupfolder

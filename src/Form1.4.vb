@@ -159,6 +159,7 @@ Partial Public Class Form1
         Friends.Close()
         Me.Text = "Friends - iContacts"
         bUser.Text = "Users (" & lVeri.Items.Count & ")"
+        TempCat = "Friends"
         acat.Text = "Friends"
         Arsiv()
         ArsivCat()

@@ -50,6 +50,8 @@ Public Class CategoryTests
     Public Sub DeleteCategoryKeepsTheMainOnesAndAsks()
         Dim f = Fresh()
         NewCategory(f, "Club")
+        AddUser(f, "Ann", "Friends")
+        AddUser(f, "Zed", "Club")
         f.uCate.SelectedItems.Clear()
         Raise(f.ContextMenuStrip3, "Opening", New CancelEventArgs)
         Assert.False(f.DeleteCategoryToolStripMenuItem.Enabled)
@@ -66,6 +68,11 @@ Public Class CategoryTests
         Assert.DoesNotContain("Club", Names(f.uCate))
         Assert.DoesNotContain("Club", f.acat.Items.Cast(Of String))
         Assert.Equal("Friends - iContacts", f.Text)
+        ' Friends is now the list shown, so a delete saves into Friends.
+        SelectRow(f.lVeri, 0)
+        Answer(DialogResult.Yes, Sub() f.bdelete.PerformClick())
+        Assert.Empty(Rows("staticfiles/Friends"))
+        Assert.False(File.Exists(Home & "staticfiles/Club"))
     End Sub
 
     <Fact>

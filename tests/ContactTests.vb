@@ -50,8 +50,9 @@ Public Class ContactTests
     End Sub
 
     <Fact>
-    Public Sub EditIntoAnotherCategoryMovesTheContact()
+    Public Sub EditIntoAnotherCategoryMovesTheContactAndLaterSavesGoThere()
         Dim f = Fresh()
+        AddUser(f, "Oda", "Other")
         AddUser(f, "Ann", "Friends")
         AddUser(f, "Bea", "Friends")
         SelectRow(f.lVeri, 0)
@@ -61,6 +62,20 @@ Public Class ContactTests
         Assert.Equal({"Ann|555-3||Planet Earth|Family"}, Rows("staticfiles/Family"))
         Assert.Equal("Family - iContacts", f.Text)
         Assert.Equal("Users (1)", f.bUser.Text)
+        ' Edits and deletes save the list shown, whatever the Add tab's category says.
+        SelectRow(f.lVeri, 0)
+        f.phone.Text = "555-7777"
+        f.Button1.PerformClick()
+        Assert.Equal({"Ann|555-7777||Planet Earth|Family"}, Rows("staticfiles/Family"))
+        Assert.Equal({"Bea"}, Rows("staticfiles/Friends").Select(Function(r) r.Split("|"c)(0)))
+        f.bMeet.PerformClick()
+        f.bUser.PerformClick()
+        Assert.Equal("Family - iContacts", f.Text)
+        f.acat.Text = "Other"
+        SelectRow(f.lVeri, 0)
+        Answer(DialogResult.Yes, Sub() f.bdelete.PerformClick())
+        Assert.Empty(Rows("staticfiles/Family"))
+        Assert.Equal({"Oda"}, Rows("staticfiles/Other").Select(Function(r) r.Split("|"c)(0)))
     End Sub
 
     <Fact>
