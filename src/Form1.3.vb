@@ -387,14 +387,14 @@ Partial Public Class Form1
         BinFormatter.Serialize(janus, New ArrayList(lMeet.Items))
         janus.Close()
 
-        Dim bfolderm As String = iSettings.ABT1.Text
+        Dim bfolderm As String = iSettings.ABT2.Text
 
         If iSettings.CheckBox1.Checked = True Then
 
             If Directory.Exists(bfolderm) Then
                 Directory.Delete(bfolderm, True)
             End If
-            CopyDirectory(AppDomain.CurrentDomain.BaseDirectory & "\staticfiles", iSettings.ABT1.Text, False)
+            CopyDirectory(AppDomain.CurrentDomain.BaseDirectory & "archive", iSettings.ABT2.Text, False)
         End If
 
         ' The file for today is kept even when empty. An emptied list for another day has its file

@@ -62,6 +62,19 @@ Public Class SettingsTests
     End Sub
 
     <Fact>
+    Public Sub BackupFollowsADeletedMeeting()
+        Dim f = Fresh()
+        Settings(f, True)
+        AddUser(f, "Ann", "Friends")
+        AddMeeting(f, Date.Now)
+        AddMeeting(f, Date.Now)
+        SelectRow(f.lMeet, 0)
+        Answer(DialogResult.Yes, Sub() f.DeleteToolStripMenuItem1.PerformClick())
+        Assert.Single(Rows("archive/" & Today))
+        Assert.Equal(Rows("archive/" & Today), Rows("backup/meetings/" & Today))
+    End Sub
+
+    <Fact>
     Public Sub BackupOffCopiesNothing()
         Dim f = Fresh()
         Settings(f, False)
