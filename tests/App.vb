@@ -126,3 +126,22 @@ Module App
         End Using
     End Function
 End Module
+
+''' <summary>
+''' Puts every test class in one collection, and closes the program after its last test, before
+''' the test domain unloads: Mono can hang or fail while it finalizes forms at the unload.
+''' </summary>
+<CollectionDefinition("App")>
+Public Class AppCollection
+    Implements ICollectionFixture(Of AppCollection.Closer)
+
+    Public Class Closer
+        Implements IDisposable
+
+        Public Sub Dispose() Implements IDisposable.Dispose
+            CloseAll()
+            GC.Collect()
+            GC.WaitForPendingFinalizers()
+        End Sub
+    End Class
+End Class

@@ -2,6 +2,7 @@ Imports System.ComponentModel
 Imports System.Runtime.Serialization.Formatters.Binary
 Imports Forms = iContacts.My.MyProject
 
+<Collection("App")>
 Public Class CategoryTests
     Private Shared Function Names(ByVal list As ListView) As IEnumerable(Of String)
         Return list.Items.Cast(Of ListViewItem).Select(Function(i) i.Text)

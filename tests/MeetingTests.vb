@@ -1,5 +1,6 @@
 Imports Forms = iContacts.My.MyProject
 
+<Collection("App")>
 Public Class MeetingTests
     Private Shared ReadOnly Tomorrow As String = Date.Now.AddDays(1).ToString("MMMMM\-dd\-yyyy\, dddd")
 

@@ -1,5 +1,6 @@
 Imports Forms = iContacts.My.MyProject
 
+<Collection("App")>
 Public Class SettingsTests
     Private Shared Function Settings(ByVal f As iContacts.Form1, ByVal backup As Boolean) As iContacts.iSettings
         f.HelpToolStripMenuItem1.PerformClick()

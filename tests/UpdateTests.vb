@@ -1,6 +1,7 @@
 Imports System.ComponentModel
 Imports Forms = iContacts.My.MyProject
 
+<Collection("App")>
 Public Class UpdateTests
     Private Shared ReadOnly Version As String = GetType(iContacts.Form1).Assembly.GetName().Version.ToString
 
