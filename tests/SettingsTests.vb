@@ -56,19 +56,12 @@ Public Class SettingsTests
         Settings(f, True)
         AddUser(f, "Ann", "Friends")
         AddMeeting(f, Date.Now)
+        AddMeeting(f, Date.Now)
         Assert.Single(Rows("backup/users/Friends"))
         Assert.Equal(Rows("staticfiles/Friends"), Rows("backup/users/Friends"))
         Assert.Equal(Rows("archive/" & Today), Rows("backup/meetings/" & Today))
-        Assert.Single(Rows("archive/" & Today))
-    End Sub
-
-    <Fact>
-    Public Sub BackupFollowsADeletedMeeting()
-        Dim f = Fresh()
-        Settings(f, True)
-        AddUser(f, "Ann", "Friends")
-        AddMeeting(f, Date.Now)
-        AddMeeting(f, Date.Now)
+        Assert.Equal(2, Rows("archive/" & Today).Count)
+        ' A deleted meeting leaves the meetings backup too.
         SelectRow(f.lMeet, 0)
         Answer(DialogResult.Yes, Sub() f.DeleteToolStripMenuItem1.PerformClick())
         Assert.Single(Rows("archive/" & Today))
