@@ -68,9 +68,14 @@ Public Class Add_Meeting
         lvi.SubItems.Add(DateTimePicker2.Text)
         lvi.SubItems.Add("Waiting")
         lvi.Font = New Font("Segoe UI", 9, FontStyle.Bold)
+        Err.Clear()
         Dim aktar As New FileStream(AppDomain.CurrentDomain.BaseDirectory & "archive\" & DateTimePicker1.Text, FileMode.Create)
         BinFormatter.Serialize(aktar, New ArrayList(Form1.lMeet.Items))
         aktar.Close()
+        If Err.Number <> 0 Then
+            MsgBox("An error occured on the saving file " & AppDomain.CurrentDomain.BaseDirectory & "archive\" & DateTimePicker1.Text, MsgBoxStyle.Exclamation)
+            Exit Sub
+        End If
         Form1.Text = "[" & DateTimePicker1.Text & "] - iContacts"
         Form1.Meet2()
         If iSettings.CheckBox1.Checked = True Then
@@ -100,13 +105,17 @@ Public Class Add_Meeting
         Dim aktar As New FileStream(AppDomain.CurrentDomain.BaseDirectory & "archive\" & DateTimePicker1.Text, FileMode.Create)
         BinFormatter.Serialize(aktar, New ArrayList(Form1.lMeet.Items))
         aktar.Close()
+        If Err.Number <> 0 Then
+            MsgBox("An error occured on the saving file " & AppDomain.CurrentDomain.BaseDirectory & "archive\" & DateTimePicker1.Text, MsgBoxStyle.Exclamation)
+            Exit Sub
+        End If
         Form1.lgmeet.Text = DateTimePicker1.Text
         Form1.Text = "[" & DateTimePicker1.Text & "] - iContacts"
         Form1.Meet2()
         If iSettings.CheckBox1.Checked = True Then
             Dim d As String = iSettings.ABT2.Text
             If Directory.Exists(d) Then
-                Directory.Delete(d)
+                Directory.Delete(d, True)
             End If
             Form1.CopyDirectory(AppDomain.CurrentDomain.BaseDirectory & "archive", iSettings.ABT2.Text, False)
         End If

@@ -75,6 +75,10 @@ Public Class Dialog2
         Dim fs As New FileStream(AppDomain.CurrentDomain.BaseDirectory & "archive\" & DateTimePicker1.Text, FileMode.Create)
         BinFormatter.Serialize(fs, New ArrayList(Form1.lMeet.Items))
         fs.Close()
+        If Err.Number <> 0 Then
+            MsgBox("An error occured on the saving file " & AppDomain.CurrentDomain.BaseDirectory & "archive\" & DateTimePicker1.Text, MsgBoxStyle.Exclamation)
+            Exit Sub
+        End If
         Form1.Text = "[" & DateTimePicker1.Text & "] - iContacts"
 
         If iSettings.CheckBox1.Checked = True Then
@@ -108,7 +112,12 @@ Public Class Dialog2
     Sub TasiVeSil()
         On Error Resume Next
         Form1.lMeet.SelectedItems(0).Remove()
+        Err.Clear()
         EskiyiKaydet()
+        If Err.Number <> 0 Then
+            MsgBox("An error occured on the saving file " & AppDomain.CurrentDomain.BaseDirectory & "archive\" & olddate.Text & vbNewLine & Err.Description, MsgBoxStyle.Exclamation)
+            Exit Sub
+        End If
         HemencecikYukle()
 
         With Form1.lMeet.Items.Add(TextBox1.Text)
@@ -117,9 +126,14 @@ Public Class Dialog2
             .SubItems.Add("Waiting")
             .Font = New Font("Segoe UI", 9, FontStyle.Bold)
 
+            Err.Clear()
             Dim fsa As New FileStream(AppDomain.CurrentDomain.BaseDirectory & "archive\" & DateTimePicker1.Text, FileMode.Create)
             BinFormatter.Serialize(fsa, New ArrayList(Form1.lMeet.Items))
             fsa.Close()
+            If Err.Number <> 0 Then
+                MsgBox("An error occured on the saving file " & AppDomain.CurrentDomain.BaseDirectory & "archive\" & DateTimePicker1.Text, MsgBoxStyle.Exclamation)
+                Exit Sub
+            End If
             Form1.Text = "[" & DateTimePicker1.Text & "] - iContacts"
             Form1.Arsiv()
             If iSettings.CheckBox1.Checked = True Then

@@ -362,7 +362,7 @@ Partial Public Class Form1
         TabControl1.SelectedIndex = 0
         auser.Select()
     End Sub
-    Sub Kaydet()
+    Function Kaydet() As Boolean
         On Error Resume Next
         ' SubItems(4) holds the category. When it no longer matches the chosen category, the row
         ' is removed from this list before the list is saved.
@@ -374,9 +374,15 @@ Partial Public Class Form1
 
         ' The whole list overwrites the file of TempCat, the category last loaded into the list.
         ' BaseDirectory already ends with a separator, and Windows accepts the forward slash here.
+        Err.Clear()
         Dim file As New System.IO.FileStream(System.AppDomain.CurrentDomain.BaseDirectory & "staticfiles/" & TempCat, IO.FileMode.Create)
         BinFormatter.Serialize(file, New ArrayList(lVeri.Items))
         file.Close()
+        ' A failed save is told and returns False, and the backup keeps its last good copy.
+        If Err.Number <> 0 Then
+            MsgBox("An error occured on the saving file " & System.AppDomain.CurrentDomain.BaseDirectory & "staticfiles\" & TempCat, MsgBoxStyle.Exclamation)
+            Return False
+        End If
         ' Settings are re-read so the backup below follows the latest stored options.
         Ayarlar()
         Dim si As String = iSettings.ABT1.Text
@@ -388,8 +394,8 @@ Partial Public Class Form1
             End If
             CopyDirectory(System.AppDomain.CurrentDomain.BaseDirectory & "\staticfiles", iSettings.ABT1.Text)
         End If
-
-    End Sub
+        Return True
+    End Function
     Sub TasiVeSil()
         On Error Resume Next
         lVeri.SelectedItems(0).Remove()

@@ -143,6 +143,10 @@ Partial Public Class Form1
                 BinFormatter.Serialize(filestt, New ArrayList(lVeri.Items))
 
                 filestt.Close()
+                If Err.Number <> 0 Then
+                    MsgBox("An error occured on the saving file " & AppDomain.CurrentDomain.BaseDirectory & "staticfiles\" & oldcat, MsgBoxStyle.Exclamation)
+                    Exit Sub
+                End If
                 'backup
                 Dim bfolder As String = iSettings.ABT1.Text
 
@@ -175,6 +179,7 @@ Partial Public Class Form1
                 lvi.SubItems.Add(ctmp)
 
 
+                Err.Clear()
                 Dim filest As New FileStream(AppDomain.CurrentDomain.BaseDirectory & "staticfiles/" & cat.Text, FileMode.Create)
 
                 BinFormatter.Serialize(filest, New ArrayList(lVeri.Items))
@@ -184,6 +189,10 @@ Partial Public Class Form1
                 Me.Text = ctmp & " - " & "iContacts"
                 bUser.Text = "Users" & " (" & lVeri.Items.Count & ")"
                 TempCat = ctmp
+                If Err.Number <> 0 Then
+                    MsgBox("An error occured on the saving file " & AppDomain.CurrentDomain.BaseDirectory & "staticfiles\" & cat.Text, MsgBoxStyle.Exclamation)
+                    Exit Sub
+                End If
 
 
                 'backupfolder
@@ -271,8 +280,9 @@ Partial Public Class Form1
         ' Later adds compare against the category now loaded.
         TempCat = ctmp
 
-        ' The new category's file is not written here; that is left to Kaydet.
-        Kaydet()
+        ' The new category's file is not written here; that is left to Kaydet. A failed save
+        ' leaves the backup as it was.
+        If Kaydet() = False Then Exit Sub
 
         'backup
         If iSettings.CheckBox1.Checked = True Then
@@ -307,7 +317,7 @@ Partial Public Class Form1
         Me.Text = acat.Text & " - " & "iContacts"
         bUser.Text = "Users" & " (" & lVeri.Items.Count & ")"
 
-        Kaydet()
+        If Kaydet() = False Then Exit Sub
 
         If iSettings.CheckBox1.Checked = True Then
             Dim bfolderu As String = iSettings.ABT1.Text
@@ -374,9 +384,12 @@ Partial Public Class Form1
                     End If
                 End If
             Next
+            Err.Clear()
             DelSave()
-        Else
-            MsgBox("An error occured on the saving file " & AppDomain.CurrentDomain.BaseDirectory & "archive\" & lMeet.SelectedItems.Item(0).SubItems(1).Text & vbNewLine & Err.Description, MsgBoxStyle.Exclamation)
+        End If
+        ' A No leaves everything as it was. A failed save of the shown day's file is told.
+        If Err.Number <> 0 Then
+            MsgBox("An error occured on the saving file " & AppDomain.CurrentDomain.BaseDirectory & "archive\" & lTemp.Text & vbNewLine & Err.Description, MsgBoxStyle.Exclamation)
         End If
     End Sub
 

@@ -30,6 +30,9 @@ Public Class MeetingTests
         Assert.Equal("Meetings (1)", f.bMeet.Text)
         Assert.Contains(Tomorrow, f.tAR.Items.Cast(Of ListViewItem).Select(Function(i) i.Text))
         Assert.Equal("[" & Tomorrow & "] - iContacts", f.Text)
+        ' A meeting that cannot be saved, the archive folder being gone, is told to the user.
+        Directory.Delete(Home & "archive", True)
+        Assert.StartsWith("An error occured on the saving file", Answer(DialogResult.OK, Sub() AddMeeting(f, Date.Now.AddDays(2))))
     End Sub
 
     <Fact>
@@ -91,6 +94,8 @@ Public Class MeetingTests
         AddMeeting(f, Date.Now)
         AddMeeting(f, Date.Now.AddDays(1))
         SelectRow(f.lMeet, 0)
+        Assert.Equal("Are you sure want to delete selected meeting(s)?" & vbLf, Answer(DialogResult.No, Sub() f.DeleteToolStripMenuItem1.PerformClick()))
+        Assert.Equal(1, Rows("archive/" & Tomorrow).Count)
         Answer(DialogResult.Yes, Sub() f.DeleteToolStripMenuItem1.PerformClick())
         Assert.False(File.Exists(Home & "archive/" & Tomorrow))
         Assert.Equal(1, f.lMeet.Items.Count)

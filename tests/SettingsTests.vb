@@ -66,6 +66,13 @@ Public Class SettingsTests
         Answer(DialogResult.Yes, Sub() f.DeleteToolStripMenuItem1.PerformClick())
         Assert.Single(Rows("archive/" & Today))
         Assert.Equal(Rows("archive/" & Today), Rows("backup/meetings/" & Today))
+        ' A save that fails, the file being held by another program, is told, and the backup
+        ' keeps its last good copy.
+        f.bUser.PerformClick()
+        Using held As New FileStream(Home & "staticfiles/Friends", FileMode.Open, FileAccess.ReadWrite, FileShare.None)
+            Assert.StartsWith("An error occured on the saving file", Answer(DialogResult.OK, Sub() AddUser(f, "Bea", "Friends")))
+        End Using
+        Assert.Equal({"Ann"}, Rows("backup/users/Friends").Select(Function(r) r.Split("|"c)(0)))
     End Sub
 
     <Fact>
