@@ -201,11 +201,11 @@ Partial Public Class Form1
                 If iSettings.CheckBox1.Checked = True Then
 
                     ' Only this subfolder is removed before the copy. Other content under ABT1 is
-                    ' kept.
+                    ' kept, and the category files there are overwritten with the current ones.
                     If Directory.Exists(bfolderuser) Then
                         Directory.Delete(bfolderuser, True)
                     End If
-                    CopyDirectory(AppDomain.CurrentDomain.BaseDirectory & "\staticfiles", iSettings.ABT1.Text, False)
+                    CopyDirectory(AppDomain.CurrentDomain.BaseDirectory & "\staticfiles", iSettings.ABT1.Text, True)
                 End If
             End If
         End If

@@ -66,13 +66,19 @@ Public Class SettingsTests
         Answer(DialogResult.Yes, Sub() f.DeleteToolStripMenuItem1.PerformClick())
         Assert.Single(Rows("archive/" & Today))
         Assert.Equal(Rows("archive/" & Today), Rows("backup/meetings/" & Today))
+        ' A contact moved to another category is in that category's backup.
+        f.bUser.PerformClick()
+        SelectRow(f.lVeri, 0)
+        f.cat.Text = "Family"
+        f.Button1.PerformClick()
+        Assert.Equal(Rows("staticfiles/Family"), Rows("backup/users/Family"))
         ' A save that fails, the file being held by another program, is told, and the backup
         ' keeps its last good copy.
-        f.bUser.PerformClick()
-        Using held As New FileStream(Home & "staticfiles/Friends", FileMode.Open, FileAccess.ReadWrite, FileShare.None)
-            Assert.StartsWith("An error occured on the saving file", Answer(DialogResult.OK, Sub() AddUser(f, "Bea", "Friends")))
+        f.TabControl1.SelectedIndex = 0
+        Using held As New FileStream(Home & "staticfiles/Family", FileMode.Open, FileAccess.ReadWrite, FileShare.None)
+            Assert.StartsWith("An error occured on the saving file", Answer(DialogResult.OK, Sub() AddUser(f, "Bea", "Family")))
         End Using
-        Assert.Equal({"Ann"}, Rows("backup/users/Friends").Select(Function(r) r.Split("|"c)(0)))
+        Assert.Equal({"Ann"}, Rows("backup/users/Family").Select(Function(r) r.Split("|"c)(0)))
     End Sub
 
     <Fact>
