@@ -367,8 +367,7 @@ Partial Public Class Form1
         Dim i As Integer
 
         dela = MsgBox("Are you sure want to delete selected meeting(s)?", MsgBoxStyle.YesNo, "Delete")
-        ' 6 is the value MsgBox returns for Yes.
-        If dela = 6 Then
+        If dela = MsgBoxResult.Yes Then
             ' Go backwards because each Remove shrinks SelectedItems and shifts the later indexes.
             For i = lMeet.SelectedItems.Count - 1 To 0 Step -1
                 lMeet.SelectedItems(i).Remove()
