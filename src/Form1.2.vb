@@ -107,9 +107,9 @@ Partial Public Class Form1
         cat.Items.Clear()
         Dim dirInfo As New DirectoryInfo(System.AppDomain.CurrentDomain.BaseDirectory & "staticfiles")
         Dim fileInfo() As FileInfo = dirInfo.GetFiles()
-        For Each Flie As FileInfo In fileInfo
-            acat.Items.Add(Flie.Name)
-            cat.Items.Add(Flie.Name)
+        For Each fi As FileInfo In fileInfo
+            acat.Items.Add(fi.Name)
+            cat.Items.Add(fi.Name)
             acat.Text = "Friends"
 
         Next

@@ -395,9 +395,9 @@ Partial Public Class Form1
     Sub DelSave()
         ' lTemp names the archive file of the day being shown, so the whole meeting list replaces
         ' that file.
-        Dim janus As New FileStream(AppDomain.CurrentDomain.BaseDirectory & "archive\" & lTemp.Text, FileMode.Create)
-        BinFormatter.Serialize(janus, New ArrayList(lMeet.Items))
-        janus.Close()
+        Dim fs As New FileStream(AppDomain.CurrentDomain.BaseDirectory & "archive\" & lTemp.Text, FileMode.Create)
+        BinFormatter.Serialize(fs, New ArrayList(lMeet.Items))
+        fs.Close()
 
         Dim bfolderm As String = iSettings.ABT2.Text
 

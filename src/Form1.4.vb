@@ -107,10 +107,10 @@ Partial Public Class Form1
         On Error Resume Next
         If File.Exists(AppDomain.CurrentDomain.BaseDirectory & "staticfiles\" & uCate.SelectedItems.Item(0).Text) = True Then
             lVeri.Items.Clear()
-            Dim Friends As New FileStream(AppDomain.CurrentDomain.BaseDirectory & "staticfiles\" & uCate.SelectedItems.Item(0).Text, FileMode.Open)
-            Dim OBJVV = BinFormatter.Deserialize(Friends)
+            Dim fs As New FileStream(AppDomain.CurrentDomain.BaseDirectory & "staticfiles\" & uCate.SelectedItems.Item(0).Text, FileMode.Open)
+            Dim OBJVV = BinFormatter.Deserialize(fs)
             lVeri.Items.AddRange(OBJVV.ToArray(GetType(ListViewItem)))
-            Friends.Close()
+            fs.Close()
             Me.Text = uCate.SelectedItems.Item(0).Text & " - iContacts"
             bUser.Text = "Users (" & lVeri.Items.Count & ")"
             TempCat = uCate.SelectedItems.Item(0).Text

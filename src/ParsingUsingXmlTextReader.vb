@@ -117,7 +117,7 @@ Module ParsingUsingXmlTextReader
         xtr.Close()
     End Sub
 
-    Public Sub veriftyURL(ByRef theURL As String)
+    Public Sub verifyURL(ByRef theURL As String)
         Dim webClient As New System.Net.WebClient
         Dim Stream As System.IO.Stream
         If Left(theURL, 7).ToUpper = "HTTP://" Then

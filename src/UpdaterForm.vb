@@ -1,8 +1,8 @@
 Public Class UpdaterForm
     Private Sub UpdaterForm_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
         Me.Refresh()
-        ' veriftyURL closes the form when the server is down; the feed is read only after it.
-        veriftyURL("http://updates.example/icontacts/update/latest.xml")
+        ' verifyURL closes the form when the server is down; the feed is read only after it.
+        verifyURL("http://updates.example/icontacts/update/latest.xml")
         If Me.IsDisposed = False Then
             ParsingUsingXmlTextReader.Main()
         End If
