@@ -12,8 +12,7 @@ Partial Public Class Form1
         If File.Exists(AppDomain.CurrentDomain.BaseDirectory & "archive\" & tAR.SelectedItems.Item(0).Text) Then
             lMeet.Items.Clear()
             Dim FS2 As New FileStream(AppDomain.CurrentDomain.BaseDirectory & "archive\" & tAR.SelectedItems.Item(0).Text, FileMode.Open)
-            Dim OBJWW = BinFormatter.Deserialize(FS2)
-            lMeet.Items.AddRange(OBJWW.ToArray(GetType(ListViewItem)))
+            lMeet.Items.AddRange(BinFormatter.Deserialize(FS2).ToArray(GetType(ListViewItem)))
             FS2.Close()
             Me.Text = "[" & tAR.SelectedItems.Item(0).Text & "] - iContacts"
         Else
@@ -48,8 +47,7 @@ Partial Public Class Form1
         If File.Exists(AppDomain.CurrentDomain.BaseDirectory & "archive\" & tAR.SelectedItems.Item(0).Text) Then
             lMeet.Items.Clear()
             Dim FS2 As New FileStream(AppDomain.CurrentDomain.BaseDirectory & "archive\" & tAR.SelectedItems.Item(0).Text, FileMode.Open)
-            Dim OBJWW = BinFormatter.Deserialize(FS2)
-            lMeet.Items.AddRange(OBJWW.ToArray(GetType(ListViewItem)))
+            lMeet.Items.AddRange(BinFormatter.Deserialize(FS2).ToArray(GetType(ListViewItem)))
             FS2.Close()
             Me.Text = "[" & tAR.SelectedItems.Item(0).Text & "] - iContacts"
         Else
@@ -108,8 +106,7 @@ Partial Public Class Form1
         If File.Exists(AppDomain.CurrentDomain.BaseDirectory & "staticfiles\" & uCate.SelectedItems.Item(0).Text) = True Then
             lVeri.Items.Clear()
             Dim fs As New FileStream(AppDomain.CurrentDomain.BaseDirectory & "staticfiles\" & uCate.SelectedItems.Item(0).Text, FileMode.Open)
-            Dim OBJVV = BinFormatter.Deserialize(fs)
-            lVeri.Items.AddRange(OBJVV.ToArray(GetType(ListViewItem)))
+            lVeri.Items.AddRange(BinFormatter.Deserialize(fs).ToArray(GetType(ListViewItem)))
             fs.Close()
             Me.Text = uCate.SelectedItems.Item(0).Text & " - iContacts"
             bUser.Text = "Users (" & lVeri.Items.Count & ")"
@@ -154,8 +151,7 @@ Partial Public Class Form1
         lVeri.Items.Clear()
         uCate.SelectedItems.Item(0).Remove()
         Dim Friends As New FileStream(AppDomain.CurrentDomain.BaseDirectory & "staticfiles\Friends", FileMode.Open)
-        Dim OBJVV = BinFormatter.Deserialize(Friends)
-        lVeri.Items.AddRange(OBJVV.ToArray(GetType(ListViewItem)))
+        lVeri.Items.AddRange(BinFormatter.Deserialize(Friends).ToArray(GetType(ListViewItem)))
         Friends.Close()
         Me.Text = "Friends - iContacts"
         bUser.Text = "Users (" & lVeri.Items.Count & ")"
