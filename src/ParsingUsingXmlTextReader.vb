@@ -34,9 +34,6 @@ Module ParsingUsingXmlTextReader
                 Exit Do
             End If
 
-            ' Read the attribute of the user node
-            Dim gender As String = xtr.GetAttribute("gender")
-
             ' Move to the middle node of the user node
             xtr.Read()
 
@@ -97,9 +94,6 @@ Module ParsingUsingXmlTextReader
             If xtr.IsStartElement = False Then
                 Exit Do
             End If
-
-            ' Read the attribute of the user node
-            Dim gender As String = xtr.GetAttribute("gender")
 
             ' Move to the middle node of the user node
             xtr.Read()
